@@ -1265,6 +1265,10 @@ Namespace TMS_Sample.TMS_Sample
             Dim objOptionParam As New COptionParam
             m_objDriverControl.GetOptionParam(objOptionParam)
             ConvertOptionParamToConfigData(objOptionParam, m_objConfigData)
+
+            Dim objIqaParam As New CIqaParam
+            m_objDriverControl.GetIqaParam(objIqaParam)
+            ConvertIqaParamToConfigData(objIqaParam, m_objConfigData)
         End Sub
 
         '/// <summary>
