@@ -1,4 +1,5 @@
 Namespace TMS_Sample.TMS_Sample
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ConfirmationForm
     Inherits System.Windows.Forms.Form
 
