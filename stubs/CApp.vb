@@ -497,20 +497,18 @@ Public Class CApp
         Dim objPage As Bitmap = If(objImage.m_eFace = ScanSide.SCAN_SIDE_BACK, objDoc.Back, objDoc.Front)
         Dim eDepth As ColorDepth = objImage.m_eColorDepth
         Dim px() As Integer
-        SyncLock objDoc
-            Select Case objImage.m_eLightSource
-                Case ImageType.IMAGETYPE_ULTRAVIOLET
-                    px = Pixels(objDoc.UV)
-                Case ImageType.IMAGETYPE_ULTRAVIOLET_MERGE
-                    Dim pxUV() As Integer = Pixels(objDoc.UV)
-                    px = Pixels(objPage)
-                    For i As Integer = 0 To px.Length - 1
-                        px(i) = Gray((Luma(px(i)) + Luma(pxUV(i))) \ 2)
-                    Next
-                Case Else
-                    px = Pixels(objPage)
-            End Select
-        End SyncLock
+        Select Case objImage.m_eLightSource
+            Case ImageType.IMAGETYPE_ULTRAVIOLET
+                px = Pixels(objDoc.UV)
+            Case ImageType.IMAGETYPE_ULTRAVIOLET_MERGE
+                Dim pxUV() As Integer = Pixels(objDoc.UV)
+                px = Pixels(objPage)
+                For i As Integer = 0 To px.Length - 1
+                    px(i) = Gray((Luma(px(i)) + Luma(pxUV(i))) \ 2)
+                Next
+            Case Else
+                px = Pixels(objPage)
+        End Select
         If objImage.m_eLightSource <> ImageType.IMAGETYPE_GRAYSCALE AndAlso eDepth = ColorDepth.COLORDEPTH_FULLCOLOR Then
             eDepth = ColorDepth.COLORDEPTH_GRAYSCALE
         End If
@@ -571,14 +569,12 @@ Public Class CApp
         If objDoc Is Nothing OrElse objDoc.unNumber <> unTransactionNumber Then
             Return ErrorCode.ERR_PARAM
         End If
-        SyncLock objDoc
-            Using g As Graphics = Graphics.FromImage(objDoc.Back)
-                g.DrawImage(m_objEndorseBitmap, 20, 20)
-                Using objFont As New Font(FontFamily.GenericSansSerif, 28.0F)
-                    g.DrawString(m_strEndorseText, objFont, Brushes.Black, 30.0F + m_objEndorseBitmap.Width, 20.0F)
-                End Using
+        Using g As Graphics = Graphics.FromImage(objDoc.Back)
+            g.DrawImage(m_objEndorseBitmap, 20, 20)
+            Using objFont As New Font(FontFamily.GenericSansSerif, 28.0F)
+                g.DrawString(m_strEndorseText, objFont, Brushes.Black, 30.0F + m_objEndorseBitmap.Width, 20.0F)
             End Using
-        End SyncLock
+        End Using
         Return ErrorCode.ERR_SUCCESS
     End Function
 
@@ -596,11 +592,7 @@ Public Class CApp
         Dim p As CIqaParam = m_objIqaParam
         Dim dW As Double = objDoc.Front.Width / DPI
         Dim dH As Double = objDoc.Front.Height / DPI
-        Dim px() As Integer
-        SyncLock objDoc
-            px = Pixels(objDoc.Front)
-        End SyncLock
-        Dim dMean As Double = px.Average(Function(c) Luma(c))
+        Dim dMean As Double = Pixels(objDoc.Front).Average(Function(c) Luma(c))
 
         If IsEnabled(p.GetUnderSize()) Then
             r.SetUnderSizeH(Result(dW < 4.0))
