@@ -33,7 +33,6 @@ Public Class CApp
 
     ''' <summary>One document on its way through the device.</summary>
     Private Class Document
-        Public strFile As String
         Public unNumber As UInteger
         Public Front As Bitmap
         Public Back As Bitmap
@@ -451,7 +450,6 @@ Public Class CApp
     Private Function LoadDocument(ByVal strFile As String) As Document
         Dim objDoc As New Document
         Dim strBase As String = Path.Combine(Path.GetDirectoryName(strFile), Path.GetFileNameWithoutExtension(strFile))
-        objDoc.strFile = strFile
         objDoc.Front = LoadImage(strFile)
         objDoc.Back = If(File.Exists(strBase & ".back.png"), LoadImage(strBase & ".back.png"), Page(objDoc.Front.Size, Color.White))
         objDoc.UV = If(File.Exists(strBase & ".uv.png"), LoadImage(strBase & ".uv.png"), Page(objDoc.Front.Size, Color.Black))
