@@ -78,13 +78,25 @@ Public Class JobTests
         Using s As New Session()
             s.AddDocument("card", Nothing, KnownColor.LightCoral)
             s.Start()
-            s.Configure(Sub(d) Find(Of RadioButton)(d, "btnRadioSMCard").Checked = True)
+            s.Configure(Sub(d)
+                            Find(Of RadioButton)(d, "btnRadioSMCard").Checked = True
+                            Find(Of CheckBox)(d, "btnCheckSCSaveFile").Checked = True
+                        End Sub)
             Assert.Equal("Front, 300DPI, Color", s.Find(Of Label)("stText4Front200BW").Text)
 
             s.Scan()
             Dim front As New Bitmap(s.Find(Of PictureBox)("stImage4Front200BW").Image)
             Dim c As Color = front.GetPixel(front.Width \ 2, front.Height \ 2)
             Assert.True(c.R > c.G + 50, c.ToString())
+            ' The saved front colour image is not overwritten by the front grayscale one.
+            Using saved As New Bitmap(Path.Combine(s.Feed, "ScanResult", "001_Image_Color_Front.jpg"))
+                c = saved.GetPixel(saved.Width \ 2, saved.Height \ 2)
+                Assert.True(c.R > c.G + 50, c.ToString())
+            End Using
+            Using saved As New Bitmap(Path.Combine(s.Feed, "ScanResult", "001_Image_Front.jpg"))
+                c = saved.GetPixel(saved.Width \ 2, saved.Height \ 2)
+                Assert.True(Math.Abs(CInt(c.R) - c.G) < 10, c.ToString())
+            End Using
             Assert.Contains("document 001 ejected to the main pocket", s.PrintOut)
         End Using
     End Sub

@@ -496,6 +496,7 @@ Namespace TMS_Sample.TMS_Sample
                         ShowErrorMessage(err)
                     End If
                 End If
+                frmConfirmation.Dispose()
             End If
         End Sub
 
@@ -582,10 +583,11 @@ Namespace TMS_Sample.TMS_Sample
             Dim res As Epson.Bank.Driver.ErrorCode = m_objDriverControl.CancelScan()
             If res <> Epson.Bank.Driver.ErrorCode.ERR_SUCCESS Then
                 ' The flag is set before the message so that ERR_WITHOUT_CB is explained as
-                ' "scanner is not in operation" rather than as a missing callback.
-                ' ShowErrorMessageImpl resets the flag only in its ERR_WITHOUT_CB branch.
+                ' "scanner is not in operation" rather than as a missing callback, and is reset
+                ' after it whatever the code, so no later message reads it.
                 m_bScanCancelError = True
                 ShowErrorMessage(res)
+                m_bScanCancelError = False
                 m_objDriverControl.CancelError()
             End If
         End Sub
@@ -657,6 +659,7 @@ Namespace TMS_Sample.TMS_Sample
                 ' the driver's IQA settings to the IQA dialog.
                 UpdateControls()
             End If
+            configForm.Dispose()
         End Sub
 
         '/// <summary>
@@ -2127,9 +2130,16 @@ Namespace TMS_Sample.TMS_Sample
                 Exit Sub
             End If
 
-            ' The bitmap is copied into a new Bitmap so the field owns its own image. DrawImage
-            ' scales that copy.
-            Image = New Bitmap(imgResult.GetBitmapImage())
+            ' The bitmap is copied into a new Bitmap so the field owns its own image, and the
+            ' driver's bitmap is disposed. DrawImage scales that copy. The bitmap it replaces is
+            ' disposed on the UI thread, after any redraw posted before it that may still read it.
+            Dim objPrevious As Bitmap = Image
+            Using objSource As Bitmap = imgResult.GetBitmapImage()
+                Image = New Bitmap(objSource)
+            End Using
+            If objPrevious IsNot Nothing Then
+                Me.BeginInvoke(New MethodInvoker(AddressOf objPrevious.Dispose))
+            End If
 
             If bSave Then
                 'CallbackProcImage JFIF or Tag Image File
@@ -2170,14 +2180,18 @@ Namespace TMS_Sample.TMS_Sample
                     Dim folderName As String = PrepareFolder()
 
                     ' The name is the transaction number padded to three digits, "Image", "UV_"
-                    ' for UV images, then the side and the extension. Example: transaction 7 with
-                    ' front UV gives "007_Image_UV_Front.jpg", and a back black-and-white image
-                    ' gives "007_Image_Back.tif". Numbers over 999 keep all their digits.
+                    ' for UV images, "Color_" for full-color images, then the side and the
+                    ' extension. Example: transaction 7 with front UV gives
+                    ' "007_Image_UV_Front.jpg", a back black-and-white image gives
+                    ' "007_Image_Back.tif", and a card's front color image gives
+                    ' "007_Image_Color_Front.jpg", apart from its front grayscale image
+                    ' "007_Image_Front.jpg". Numbers over 999 keep all their digits.
                     folderName = System.IO.Path.Combine( _
                         folderName, _
                         ulTransactionNumber.ToString("000") + "_" + _
                         "Image" + "_" + _
                         If(imgResult.GetLightSource() = Epson.Bank.Driver.ImageType.IMAGETYPE_ULTRAVIOLET, "UV_", "") + _
+                        If(eColorDepth = Epson.Bank.Driver.ColorDepth.COLORDEPTH_FULLCOLOR, "Color_", "") + _
                         If(imgResult.GetFace() = Epson.Bank.Driver.ScanSide.SCAN_SIDE_BACK, "Back", "Front") + _
                         "." + _
                         strFileExtensions _
@@ -2221,24 +2235,28 @@ Namespace TMS_Sample.TMS_Sample
             If stImage4Front200BW.Image IsNot Nothing Then
                 stImage4Front200BW.Image.Dispose()
                 stImage4Front200BW.Image = Nothing
+                If m_Image4Front200BW IsNot Nothing Then m_Image4Front200BW.Dispose()
                 m_Image4Front200BW = Nothing
             End If
 
             If stImage4Back200BW.Image IsNot Nothing Then
                 stImage4Back200BW.Image.Dispose()
                 stImage4Back200BW.Image = Nothing
+                If m_Image4Back200BW IsNot Nothing Then m_Image4Back200BW.Dispose()
                 m_Image4Back200BW = Nothing
             End If
 
             If stImage4Front100GS.Image IsNot Nothing Then
                 stImage4Front100GS.Image.Dispose()
                 stImage4Front100GS.Image = Nothing
+                If m_Image4Front100GS IsNot Nothing Then m_Image4Front100GS.Dispose()
                 m_Image4Front100GS = Nothing
             End If
 
             If stImage4Front100UV.Image IsNot Nothing Then
                 stImage4Front100UV.Image.Dispose()
                 stImage4Front100UV.Image = Nothing
+                If m_Image4Front100UV IsNot Nothing Then m_Image4Front100UV.Dispose()
                 m_Image4Front100UV = Nothing
             End If
         End Sub
