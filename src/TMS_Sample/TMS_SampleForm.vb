@@ -1851,6 +1851,14 @@ Namespace TMS_Sample.TMS_Sample
                     objConfigData.bCheck_IQA_Piggyback = True
             End Select
 
+            ' Sets the "PartialImage".
+            Select Case objIqaParam.GetPartialImage()
+                Case Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED
+                    objConfigData.bCheck_IQA_PartialImage = False
+                Case Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED
+                    objConfigData.bCheck_IQA_PartialImage = True
+            End Select
+
         End Sub
 
         '/// <summary>
