@@ -139,7 +139,6 @@ Public Enum MfErrorSelect
     ERROR_YES = 1
 End Enum
 
-' CIqaParam's default pocket is the number 34: the main pocket.
 Public Enum MfEject
     OPT_COLLECT_POCKET = 34
     OPT_REVERFLECT_FRONT = 35

@@ -7,19 +7,10 @@ Namespace TMS_Sample.TMS_Sample
 ''' them, and getters return the last value stored.
 ''' </summary>
 Public Class CIqaParam
-    ''' <summary>
-    ''' The first four defaults are raw integers cast with CType. CType accepts any integer for an
-    ''' enum without checking that a member with that value exists, so editing the number changes
-    ''' the driver setting with no compile-time check.
-    ''' </summary>
-    Private m_eIqaDetect As MfErrorSelect = CType(0, MfErrorSelect)  'Set Image Quality alarm function switch
-    Private m_eColorDepth As ColorDepth = CType(1, ColorDepth)      'set image color depth
-    Private m_eCancel As MfCancel = CType(0, MfCancel)		'Image Quality alarm cancellation original processing setting
-    ''' <summary>
-    ''' 34 is cast to MfEject as it stands rather than named, so the pocket it selects depends only
-    ''' on the driver's enum values.
-    ''' </summary>
-    Private m_eEjectPocket As MfEject = CType(34, MfEject)			'Image Quality alarm Eject Pocket Setting
+    Private m_eIqaDetect As MfErrorSelect = MfErrorSelect.ERROR_NO  'Set Image Quality alarm function switch
+    Private m_eColorDepth As ColorDepth = ColorDepth.COLORDEPTH_BLACKWHITE      'set image color depth
+    Private m_eCancel As MfCancel = MfCancel.OPT_NG_DISABLED		'Image Quality alarm cancellation original processing setting
+    Private m_eEjectPocket As MfEject = MfEject.OPT_COLLECT_POCKET			'Image Quality alarm Eject Pocket Setting
     'first define  Indivisual check level
     Private m_eUnderSize As MfIqaTest = MfIqaTest.MF_IQA_TEST_NOCHECK 'Alarm item settings for Under Size Classification
     ''' <summary>
