@@ -1420,8 +1420,6 @@ Namespace TMS_Sample.TMS_Sample
         '/// This function converts the configuration data into "CMicrParam" object.
         '/// </remarks>
         Private Sub ConvertConfigDataToMicrParam(ByVal objConfigData As StructByStep, ByRef objMicrParam As CMicrParam)
-            Dim bSet As Boolean = True
-
             If (objMicrParam Is Nothing) Then
                 Exit Sub
             End If
@@ -1438,13 +1436,10 @@ Namespace TMS_Sample.TMS_Sample
                     objMicrParam.SetFont(Epson.Bank.Driver.MfMicrFont.MICR_CMC7)
             End Select
 
-            ' bSet is always True, so "Case bSet = False" compares the flag with False and "Case
-            ' bSet = True" compares it with True. The Select is a plain two-way branch on the
-            ' Boolean. Every converter below uses the same pattern.
             Select Case objConfigData.bCheck_MICR_ClearSpace
-                Case bSet = False
+                Case False
                     objMicrParam.SetClearSpace(False)
-                Case bSet = True
+                Case True
                     objMicrParam.SetClearSpace(True)
             End Select
 
@@ -1452,9 +1447,9 @@ Namespace TMS_Sample.TMS_Sample
             ' Parsing follows the MICR SaveFile box. SaveMicrData writes the parsed fields, such
             ' as account number and amount, only when that box is on.
             Select Case objConfigData.bCheck_MICR_SaveFile
-                Case bSet = False
+                Case False
                     objMicrParam.SetParsing(False)
-                Case bSet = True
+                Case True
                     objMicrParam.SetParsing(True)
             End Select
 
@@ -1511,8 +1506,6 @@ Namespace TMS_Sample.TMS_Sample
         '/// This function converts the configuration data into "COptionParam" object.
         '/// </remarks>
         Private Sub ConvertConfigDataToOptionParam(ByVal objConfigData As StructByStep, ByRef objOptionParam As COptionParam)
-            Dim bSet As Boolean = True
-
             If (objOptionParam Is Nothing) Then
                 Exit Sub
             End If
@@ -1530,9 +1523,9 @@ Namespace TMS_Sample.TMS_Sample
             End Select
 
             Select Case objConfigData.bCheck_Endorsement_PrnDataUnreceiveCancel
-                Case bSet = False
+                Case False
                     objOptionParam.SetPrnDataUnreceiveCancel(Epson.Bank.Driver.MfCancel.OPT_NG_DISABLED)
-                Case bSet = True
+                Case True
                     objOptionParam.SetPrnDataUnreceiveCancel(Epson.Bank.Driver.MfCancel.OPT_NG_ENABLED)
             End Select
 
@@ -1865,8 +1858,6 @@ Namespace TMS_Sample.TMS_Sample
         '/// This callback procedure converts the configuration data into the "CIqaParam" object.
         '/// </summary>
         Public Sub ConvertConfigDataToIqaParam(ByVal objConfigData As StructByStep, ByRef objIqaParam As CIqaParam)
-            Dim bSet As Boolean = True
-
             If objIqaParam Is Nothing Then
                 Exit Sub
             End If
@@ -1877,17 +1868,17 @@ Namespace TMS_Sample.TMS_Sample
 
             ' > Sets the "IqaDetect".
             Select Case objConfigData.bCheck_IQA_Detect
-                Case bSet = False
+                Case False
                     objIqaParam.SetIqaDetect(Epson.Bank.Driver.MfErrorSelect.ERROR_NO)
-                Case bSet = True
+                Case True
                     objIqaParam.SetIqaDetect(Epson.Bank.Driver.MfErrorSelect.ERROR_YES)
             End Select
 
             ' > Sets the "IqaCancel".
             Select Case objConfigData.bCheck_IQA_Cancel
-                Case bSet = False
+                Case False
                     objIqaParam.SetIqaCancel(Epson.Bank.Driver.MfCancel.OPT_NG_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetIqaCancel(Epson.Bank.Driver.MfCancel.OPT_NG_ENABLED)
             End Select
 
@@ -1905,137 +1896,137 @@ Namespace TMS_Sample.TMS_Sample
 
             ' > Sets the "UnderSize".
             Select Case objConfigData.bCheck_IQA_UnderSize
-                Case bSet = False
+                Case False
                     objIqaParam.SetUnderSize(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetUnderSize(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "OverSize".
             Select Case objConfigData.bCheck_IQA_OverSize
-                Case bSet = False
+                Case False
                     objIqaParam.SetOverSize(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetOverSize(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "MInCompressed".
             Select Case objConfigData.bCheck_IQA_MinCompressed
-                Case bSet = False
+                Case False
                     objIqaParam.SetMinCompressed(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetMinCompressed(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "MaxCompressed".
             Select Case objConfigData.bCheck_IQA_MaxCompressed
-                Case bSet = False
+                Case False
                     objIqaParam.SetMaxCompressed(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetMaxCompressed(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "FrontRearImageMismatch".
             Select Case objConfigData.bCheck_IQA_FrontRearMismatch
-                Case bSet = False
+                Case False
                     objIqaParam.SetFrontRearImageMismatch(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetFrontRearImageMismatch(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "ImageTooLight".
             Select Case objConfigData.bCheck_IQA_TooLight
-                Case bSet = False
+                Case False
                     objIqaParam.SetImageTooLight(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetImageTooLight(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "ImageTooDark".
             Select Case objConfigData.bCheck_IQA_TooDark
-                Case bSet = False
+                Case False
                     objIqaParam.SetImageTooDark(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetImageTooDark(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "HorizontalStreaks".
             Select Case objConfigData.bCheck_IQA_HorizontalStreaks
-                Case bSet = False
+                Case False
                     objIqaParam.SetHorizontalStreaksPresent(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetHorizontalStreaksPresent(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "SpotNoise".
             Select Case objConfigData.bCheck_IQA_SpotNoise
-                Case bSet = False
+                Case False
                     objIqaParam.SetSpotNoise(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetSpotNoise(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "OutOfFocus".
             Select Case objConfigData.bCheck_IQA_OutOfFocus
-                Case bSet = False
+                Case False
                     objIqaParam.SetOutOfFocus(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetOutOfFocus(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "FoldedTornCorner".
             Select Case objConfigData.bCheck_IQA_DocCorners
-                Case bSet = False
+                Case False
                     objIqaParam.SetFoldedTornCorner(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetFoldedTornCorner(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "FoldedTornEdge".
             Select Case objConfigData.bCheck_IQA_DocEdges
-                Case bSet = False
+                Case False
                     objIqaParam.SetFoldedTornEdge(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetFoldedTornEdge(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "FramingError".
             Select Case objConfigData.bCheck_IQA_FramingError
-                Case bSet = False
+                Case False
                     objIqaParam.SetFramingError(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetFramingError(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "ExcessiveSkew".
             Select Case objConfigData.bCheck_IQA_Skew
-                Case bSet = False
+                Case False
                     objIqaParam.SetExcessiveSkew(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetExcessiveSkew(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "CarbonStripDetection".
             Select Case objConfigData.bCheck_IQA_CarbonStrip
-                Case bSet = False
+                Case False
                     objIqaParam.SetCarbonStripDetection(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetCarbonStripDetection(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "Piggyback".
             Select Case objConfigData.bCheck_IQA_Piggyback
-                Case bSet = False
+                Case False
                     objIqaParam.SetPiggyback(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetPiggyback(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
             ' > Sets the "PartialImage".
             Select Case objConfigData.bCheck_IQA_PartialImage
-                Case bSet = False
+                Case False
                     objIqaParam.SetPartialImage(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_DISABLED)
-                Case bSet = True
+                Case True
                     objIqaParam.SetPartialImage(Epson.Bank.Driver.MfIqaTest.IQA_VALUE_ENABLED)
             End Select
 
@@ -2050,8 +2041,6 @@ Namespace TMS_Sample.TMS_Sample
         '/// This function converts the "ConfirmationData" object into the "COptionParam" object.
         '/// </remarks>
         Private Sub ConvertConfirmationDataToOptionParam(ByVal objConfirmationData As ConfirmationData, ByRef objOptionParam As COptionParam)
-            Dim bSet As Boolean = True
-
             If (objConfirmationData Is Nothing) Then
                 Exit Sub
             End If
@@ -2071,9 +2060,9 @@ Namespace TMS_Sample.TMS_Sample
 
             ' False keeps CONFIRMATION_VALUE_NG_DOCODE; True selects CONFIRMATION_VALUE_RESCAN.
             Select Case objConfirmationData.bCheck_Confirmation_Cancel
-                Case bSet = False
+                Case False
                     objOptionParam.SetConfirmationCancel(Epson.Bank.Driver.MfProcessContinue.CONFIRMATION_VALUE_NG_DOCODE)
-                Case bSet = True
+                Case True
                     objOptionParam.SetConfirmationCancel(Epson.Bank.Driver.MfProcessContinue.CONFIRMATION_VALUE_RESCAN)
             End Select
         End Sub
