@@ -38,11 +38,11 @@ Namespace TMS_Sample.TMS_Sample
                 End If
 
                 '/// terminate the driver
-                Dim res As Epson.Bank.Driver.ErrorCode = 0
+                Dim res As Epson.Bank.Driver.ErrorCode = Epson.Bank.Driver.ErrorCode.ERR_SUCCESS
                 Try
                     If m_objDriverControl IsNot Nothing Then
                         res = TerminateDriver()
-                        If res <> 0 Then
+                        If res <> Epson.Bank.Driver.ErrorCode.ERR_SUCCESS Then
                             ShowErrorMessage(res)
                         End If
                     End If

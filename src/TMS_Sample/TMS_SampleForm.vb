@@ -438,7 +438,7 @@ Namespace TMS_Sample.TMS_Sample
 
                 Dim objIqaResult As New CIqaResult
                 res = m_objDriverControl.GetIqaResult(objIqaResult)
-                If res = 0 Then ' if the device does reply soon an answer of problem Iqa
+                If res = Epson.Bank.Driver.ErrorCode.ERR_SUCCESS Then ' if the device does reply soon an answer of problem Iqa
                     ' This call runs on the thread that raised the callback; no Invoke is done
                     ' here.
                     m_IqaResultDlg.DisplayIqaResult(objIqaResult)
@@ -726,7 +726,7 @@ Namespace TMS_Sample.TMS_Sample
 
             Dim errText As String = Nothing
             Dim selected As DialogResult = DialogResult.None
-            Dim res As Epson.Bank.Driver.ErrorCode = 0
+            Dim res As Epson.Bank.Driver.ErrorCode = Epson.Bank.Driver.ErrorCode.ERR_SUCCESS
 
             ' Initialize the driver.
             res = m_objDriverControl.InitDevice()
