@@ -1,5 +1,4 @@
 Imports com.epson.bank.driver
-Imports TMS_Sample
 Namespace TMS_Sample.TMS_Sample
 ''' -----------------------------------------------------------------------------
 ''' <summary>
@@ -76,12 +75,9 @@ Public Class IqaResultForm
         ' the call on the UI thread and returns at once, so the caller never waits for the screen
         ' to update.
         If Me.InvokeRequired Then
-            ' BeginInvoke takes the arguments as an object array. Its single element becomes
-            ' objIqaResult in the reposted call.
-            Dim MyParams() As Object = {objIqaResult}
             ' This reposts through DisplayIqaResult, which is only assigned in Load. The form must
             ' have loaded, and so have a window handle, before a call comes from another thread.
-            Me.BeginInvoke(DisplayIqaResult, MyParams)
+            Me.BeginInvoke(DisplayIqaResult, New Object() {objIqaResult})
             Exit Sub
         End If
 

@@ -2169,8 +2169,6 @@ Namespace TMS_Sample.TMS_Sample
                         Exit Try
                     End If
 
-                    Dim imageData As System.IO.Stream = imgResult.GetImageData()
-                    Dim byImage As Integer = imgResult.GetImageSize()
                     Dim ulTransactionNumber As Integer = imgResult.GetTransactionNumber()
 
                     ' Create the folder for saving the result files
