@@ -142,8 +142,8 @@ Public Class CIqaParam
     ''' <summary>
     ''' Named SetSpotNoise here but SetSpotNosise in CIqaResult.
     ''' </summary>
-    Public Sub SetSpotNoise(ByVal eSpotNosise As MfIqaTest)
-        m_eSpotNoise = eSpotNosise
+    Public Sub SetSpotNoise(ByVal eSpotNoise As MfIqaTest)
+        m_eSpotNoise = eSpotNoise
     End Sub
 
     Public Function GetSpotNoise() As MfIqaTest

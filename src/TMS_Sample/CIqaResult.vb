@@ -27,7 +27,7 @@ Public Class CIqaResult
     Private m_eImageTooLight As MfIqaResultValue = MfIqaResultValue.NOT_PERFORMED '[R] Bit  8: [b16]　Bit 16: Condition IQ30 - Image Too Light
     Private m_eImageTooDark As MfIqaResultValue = MfIqaResultValue.NOT_PERFORMED '[R] Bit  9: [b18]　Bit 18: Condition IQ31 - Image Too Dark
     Private m_eHorizontalStreaksPresent As MfIqaResultValue = MfIqaResultValue.NOT_PERFORMED '[R] Bit 10: [b20]　Bit 20: Condition IQ32 - Horizontal Streaks Present
-    Private m_eSpotNosise As MfIqaResultValue = MfIqaResultValue.NOT_PERFORMED '[R] Bit 11: [b22]　Bit 22: Condition IQ33 - Spot Noise
+    Private m_eSpotNoise As MfIqaResultValue = MfIqaResultValue.NOT_PERFORMED '[R] Bit 11: [b22]　Bit 22: Condition IQ33 - Spot Noise
     Private m_eOutOfFocus As MfIqaResultValue = MfIqaResultValue.NOT_PERFORMED '[R] Bit 12: [b24]　Bit 24: Condition IQ34 - Out Of Focus Item
     Private m_eFoldedCorner As MfIqaResultValue = MfIqaResultValue.NOT_PERFORMED '[R] Bit 13: [b26]　Bit 26: Condition IQ35 - Folded Corner Item
     ''' <summary>
@@ -72,8 +72,8 @@ Public Class CIqaResult
         Return m_eUndersizeH
     End Function
 
-    Public Sub SetUnderSizeV(ByVal eUndersize As MfIqaResultValue)
-        m_eUndersizeV = eUndersize
+    Public Sub SetUnderSizeV(ByVal eUndersizeV As MfIqaResultValue)
+        m_eUndersizeV = eUndersizeV
     End Sub
     Public Function GetUnderSizeV() As MfIqaResultValue
         Return m_eUndersizeV
@@ -147,12 +147,12 @@ Public Class CIqaResult
     ''' This class names it SetSpotNosise while CIqaParam uses SetSpotNoise, so code that copies
     ''' between the two classes must use each spelling as it stands.
     ''' </summary>
-    Public Sub SetSpotNosise(ByVal eSpotNosise As MfIqaResultValue)
-        m_eSpotNosise = eSpotNosise
+    Public Sub SetSpotNosise(ByVal eSpotNoise As MfIqaResultValue)
+        m_eSpotNoise = eSpotNoise
     End Sub
 
     Public Function GetSpotNosise() As MfIqaResultValue
-        Return m_eSpotNosise
+        Return m_eSpotNoise
     End Function
 
     Public Sub SetOutOfFocus(ByVal eOutOfFocus As MfIqaResultValue)
@@ -164,23 +164,19 @@ Public Class CIqaResult
     End Function
 
     ''' <summary>
-    ''' Writes only the folded-corner result, although the parameter name covers both. The
-    ''' torn-corner result goes through SetTornCorner. CIqaParam's single FoldedTornCorner level
-    ''' applies to both results.
+    ''' Writes only the folded-corner result. The torn-corner result goes through SetTornCorner.
+    ''' CIqaParam's single FoldedTornCorner level applies to both results.
     ''' </summary>
-    Public Sub SetFoldedCorner(ByVal eFoldedTornCorner As MfIqaResultValue)
-        m_eFoldedCorner = eFoldedTornCorner
+    Public Sub SetFoldedCorner(ByVal eFoldedCorner As MfIqaResultValue)
+        m_eFoldedCorner = eFoldedCorner
     End Sub
 
     Public Function GetFoldedCorner() As MfIqaResultValue
         Return m_eFoldedCorner
     End Function
 
-    ''' <summary>
-    ''' Uses the same parameter name as SetFoldedCorner but writes m_eTornCorner only.
-    ''' </summary>
-    Public Sub SetTornCorner(ByVal eFoldedTornCorner As MfIqaResultValue)
-        m_eTornCorner = eFoldedTornCorner
+    Public Sub SetTornCorner(ByVal eTornCorner As MfIqaResultValue)
+        m_eTornCorner = eTornCorner
     End Sub
 
     Public Function GetTornCorner() As MfIqaResultValue
@@ -223,8 +219,8 @@ Public Class CIqaResult
         Return m_eCarbonStripDetection
     End Function
 
-    Public Sub SetPiggyback(ByVal ePggyback As MfIqaResultValue)
-        m_ePiggyback = ePggyback
+    Public Sub SetPiggyback(ByVal ePiggyback As MfIqaResultValue)
+        m_ePiggyback = ePiggyback
     End Sub
 
     Public Function GetPiggyback() As MfIqaResultValue
