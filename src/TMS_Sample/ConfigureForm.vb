@@ -354,7 +354,7 @@ Public Class ConfigureForm
 
         ' This overrides the media block for the print-mode radios. PhysicalPayee is not disabled
         ' for Card, so Card with PhysicalPayee enables them again here.
-        If (btnRadioPTPhysical.Enabled.Equals(True) AndAlso btnRadioPTPhysical.Checked) OrElse (btnRadioPTPhysicalPayee.Enabled.Equals(True) AndAlso btnRadioPTPhysicalPayee.Checked) Then
+        If (btnRadioPTPhysical.Enabled AndAlso btnRadioPTPhysical.Checked) OrElse (btnRadioPTPhysicalPayee.Enabled AndAlso btnRadioPTPhysicalPayee.Checked) Then
             btnRadioPMHighSpeed.Enabled = True
             btnRadioPMDataWaiting.Enabled = True
         Else
@@ -362,7 +362,7 @@ Public Class ConfigureForm
             btnRadioPMDataWaiting.Enabled = False
         End If
         'Print Mode group box
-        If btnRadioPMHighSpeed.Enabled.Equals(True) AndAlso btnRadioPMHighSpeed.Checked Then
+        If btnRadioPMHighSpeed.Enabled AndAlso btnRadioPMHighSpeed.Checked Then
             btnCheckENPrnDataReceiveCancel.Enabled = True
         Else
             btnCheckENPrnDataReceiveCancel.Enabled = False
